@@ -40,7 +40,7 @@ Module basUTINDRES11_Ec7
                 ' A positive friction angle is printed on its own. Zero or a negative value prints
                 ' the given KA and K0 instead.
                 If fFi > 0 Then
-                    .Doc.AddWrite(New String() {"A", "T52", "F4.1"}, bp(1), fFi)
+                    .Doc.AddWrite(New String() {"A", "T53", "F4.1"}, bp(1), fFi)
                 Else
                     .Doc.AddWrite(New String() {"A", "T53", "F4.2"}, bp(2), KA)
                     .Doc.AddWrite(New String() {"A", "T51", "F6.2"}, bp(3), K0)

@@ -130,6 +130,7 @@ Public Class clsEc711
         Sr.num = synolorApp.InputParam.GetIndataParamSingle(enumInPar.eVinge_vag_sr, 0, 0)
 
         Fik.num = synolorApp.InputParam.GetIndataParamSingle(enumInPar.eGrund_platta_jord_rad_fik, 0, 0)
+        FikGiven.ValueJN = synolorApp.InputParam.GetIndataParamText(enumInPar.eGrund_platta_jord_rad_fik, 1, 0)
         Ka.num = synolorApp.InputParam.GetIndataParamSingle(enumInPar.eGrund_platta_mark_rad_Koap, 0, 0)
         Kv.num = synolorApp.InputParam.GetIndataParamSingle(enumInPar.eGrund_platta_mark_rad_Koap, 1, 0)
         Zgvy.num = synolorApp.InputParam.GetIndataParamSingle(enumInPar.eGrund_platta_mark_zgvy, 0, 0)
@@ -170,6 +171,7 @@ Public Class clsEc711
         synolorApp.InputParam.SetIndataParamSingle(enumInPar.eVinge_vag_sr, Sr.num, 0, 0)
 
         synolorApp.InputParam.SetIndataParamSingle(enumInPar.eGrund_platta_jord_rad_fik, Fik.num, 0, 0)
+        synolorApp.InputParam.SetIndataParamText(enumInPar.eGrund_platta_jord_rad_fik, FikGiven.ValueJN, 1, 0)
         synolorApp.InputParam.SetIndataParamSingle(enumInPar.eGrund_platta_mark_rad_Koap, Ka.num, 0, 0)
         synolorApp.InputParam.SetIndataParamSingle(enumInPar.eGrund_platta_mark_rad_Koap, Kv.num, 1, 0)
         synolorApp.InputParam.SetIndataParamSingle(enumInPar.eGrund_platta_mark_zgvy, Zgvy.num, 0, 0)

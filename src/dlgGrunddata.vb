@@ -98,13 +98,17 @@ Public Class dlgGrunddata
     End Property
 
     ''' <summary>
-    ''' Refreshes the fields from the stored values and shows only the frame for the chosen input
-    ''' mode. Fields in the hidden frame keep their old text.
+    ''' Refreshes the fields from the stored values. Both frames stay visible, since each holds
+    ''' the radio button that chooses it; only the chosen mode's fields are enabled, and fields of
+    ''' the other mode keep their old text.
     ''' </summary>
     Private Sub Skriv()
         Dim rbt As Boolean = synolorApp.Construction.FikGiven.Value
-        frameFriktion.Visible = rbt
-        frameKoap.Visible = Not rbt
+        rbtnFriktion.Checked = rbt
+        rbtnKoap.Checked = Not rbt
+        edtFik.Enabled = rbt
+        edtKa.Enabled = Not rbt
+        edtKv.Enabled = Not rbt
 
         If rbt Then
             edtFik.Text = synolorApp.Construction.Fik.txt

@@ -171,6 +171,7 @@ Public Property Status As enumDialogStatus
     Private Sub cmbTyp_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTyp.SelectedIndexChanged
         ' A SelectedIndex of -1 would fail the forceTypes lookup.
         force.Typ = CType(forceTypes(cmbTyp.SelectedIndex), clsForce_bas.enumForceType)
+        Skriv()
     End Sub
 
 End Class

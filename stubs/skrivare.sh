@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Skrivarens ersättare (stand-in, inte en del av programmet): maskinen har ingen skrivare.
+# Startar CUPS och lägger till kön "PDF" (cups-pdf) som standardskrivare; en utskrift blir
+# en PDF-fil i ~/PDF för den som skrev ut. Kräver Debians paket cups och printer-driver-cups-pdf.
+set -e
+if ! lpstat -r >/dev/null 2>&1; then
+    /usr/sbin/cupsd
+    for i in $(seq 1 40); do lpstat -r >/dev/null 2>&1 && break; sleep 0.25; done
+fi
+lpadmin -p PDF -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd -E
+lpadmin -d PDF

@@ -1,0 +1,67 @@
+''' <summary>
+''' Lasterna: kraftlistan från dlgKrafter fram till BerMrk11, och valet av lastkombinationer.
+''' </summary>
+Public Class tstLaster
+
+    ' Dialogens kontroller är Friend; de hämtas med namn och anropas sent bundet.
+    Private Function Kontroll(ByVal dlg As Form, ByVal namn As String) As Object
+        Return dlg.Controls.Find(namn, True)(0)
+    End Function
+
+    <Fact>
+    Public Sub KraftFranDialogenNarBerakningen()
+        basSynolorApp.Skapa()
+        synolorApp.frm = New frmHuvud
+        Dim T(32), M(32), MB, HRB, VRB, Y, Jsum As Single
+        Dim nstr As Integer = synolorApp.Construction.Nstr.num
+        ResFilMrk11(1, nstr, T, M, MB, HRB, VRB, Y, Jsum, "LOAD")
+        Dim mb0 As Single = MB
+        Dim dlg As New dlgKrafter
+        dlg.Show()
+        Application.DoEvents()
+
+        ' Ny punktkraft 50 kN/m vid 1 m, skriven i rutorna och validerad som vid fokusbyte.
+        Kontroll(dlg, "btnNy").PerformClick()
+        Kontroll(dlg, "cmbTyp").SelectedIndex = 0
+        Assert.True(Kontroll(dlg, "edtStart").Visible)
+        Kontroll(dlg, "edtVanster").Text = "50"
+        Kontroll(dlg, "edtStart").Text = "1"
+        dlg.ValidateChildren(ValidationConstraints.Visible)
+        Kontroll(dlg, "OKButton").PerformClick()
+        dlg.Dispose()
+
+        ' Kraften står i listan och i lagret, och omräkningen ger ett annat inspänningsmoment.
+        Assert.True(synolorApp.Construction.CheckModifierad())
+        ResFilMrk11(1, nstr, T, M, MB, HRB, VRB, Y, Jsum, "LOAD")
+        Assert.NotEqual(mb0, MB)
+        Assert.Equal(2, clsForceFile_bas.List.Count)
+        With synolorApp.InputParam
+            Assert.Equal(2, .GetIndataParamInteger(enumInPar.eLast_antal, 0, 0))
+            Assert.Equal(CInt(clsForce_bas.enumForceType.Punktkraft), .GetIndataParamInteger(enumInPar.eLast_typ, 1, 0))
+            Assert.Equal(50.0F, .GetIndataParamSingle(enumInPar.eLast_varde, 1, 0))
+            Assert.Equal(1.0F, .GetIndataParamSingle(enumInPar.eLast_varde, 1, 2))
+        End With
+        Assert.False(synolorApp.Construction.CheckModifierad())
+    End Sub
+
+    <Fact>
+    Public Sub LastkombinationerValjs()
+        basSynolorApp.Skapa()
+        Dim lkb As Func(Of Integer, Boolean) =
+            Function(J) clsLoadCombFile.OMLKB(J) Or synolorApp.Construction.Load.DefaultComb.Contains(J)
+
+        ' Utan kraft räknas bara 2, 3 och 4, samma som DefaultLkb skriver ut.
+        clsForceFile_bas.List.Clear()
+        Assert.True(synolorApp.Construction.CheckModifierad())
+        For J As Integer = 1 To 10
+            Assert.False(clsLoadCombFile.OMLKB(J))
+            Assert.Equal(J >= 2 And J <= 4, lkb(J))
+        Next
+
+        ' En överlast finns i alla fyra kombinationerna.
+        clsForceFile_bas.List.Add(New clsForce)
+        For J As Integer = 1 To 5
+            Assert.Equal(J <= 4, clsLoadCombFile.OMLKB(J))
+        Next
+    End Sub
+End Class
