@@ -127,6 +127,7 @@ Public Class clsDrawObject
             End If
             sf.LineAlignment = StringAlignment.Far
             ' Som konturer, så att texten skalas som linjerna även på Monos skrivarsida.
+            g.SmoothingMode = SmoothingMode.AntiAlias
             Using kontur As New GraphicsPath
                 kontur.AddString(MattText, f.FontFamily, f.Style, f.Size, New PointF(0, 0), sf)
                 g.FillPath(Brushes.Black, kontur)

@@ -99,16 +99,16 @@ Public Class dlgGrunddata
 
     ''' <summary>
     ''' Refreshes the fields from the stored values. Both frames stay visible, since each holds
-    ''' the radio button that chooses it; only the chosen mode's fields are enabled, and fields of
+    ''' the radio button that chooses it; only the chosen mode's fields are shown, and fields of
     ''' the other mode keep their old text.
     ''' </summary>
     Private Sub Skriv()
         Dim rbt As Boolean = synolorApp.Construction.FikGiven.Value
         rbtnFriktion.Checked = rbt
         rbtnKoap.Checked = Not rbt
-        edtFik.Enabled = rbt
-        edtKa.Enabled = Not rbt
-        edtKv.Enabled = Not rbt
+        edtFik.Visible = rbt
+        edtKa.Visible = Not rbt
+        edtKv.Visible = Not rbt
 
         If rbt Then
             edtFik.Text = synolorApp.Construction.Fik.txt
