@@ -172,7 +172,8 @@ Module basSNITTKR
 
         'tyngdpunktens läge
 
-        PARGR1 = H3 + H2 * R / (R + H1vägnivå)
+        ' A level wing bottom (R = 0) adds nothing, also with a level road where R + H1vägnivå is 0.
+        PARGR1 = H3 + If(R = 0, 0, H2 * R / (R + H1vägnivå))
         PARGR2 = L3 * H1vägnivå + H2 + H3  '20070212
         Y = PARGR1 / 4 + 3 * PARGR2 * (19 * PARGR2 / 3 + 20) / (8 * (19 * PARGR2 / 2 + 20))
 

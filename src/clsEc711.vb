@@ -193,7 +193,7 @@ Public Class clsEc711
     Public Function Modifierad()
 
         Return L2.Modifierad() Or L3.Modifierad() Or H1.Modifierad() Or H2.Modifierad() Or H3.Modifierad() _
-            Or FL.Modifierad() Or V1.Modifierad() Or V2.Modifierad() Or VagLutn.Modifierad() Or Sr.Modifierad() _
+            Or FL.Modifierad() Or T1.Modifierad() Or T2.Modifierad() Or T3.Modifierad() Or V1.Modifierad() Or V2.Modifierad() Or VagLutn.Modifierad() Or Sr.Modifierad() _
             Or FikGiven.Modifierad() Or Fik.Modifierad() Or Ka.Modifierad() _
             Or Kv.Modifierad() Or Zgvy.Modifierad() Or Yover.Modifierad() Or Yunder.Modifierad() _
             Or Nstr.Modifierad() Or Rak.Modifierad() Or SLS_K.Modifierad() Or SLS_F.Modifierad() _
@@ -317,7 +317,7 @@ Public Class clsEc711
                             ' Each cell takes the value at its midpoint, linear between f1 and f2.
                             ' Example: f1 10, f2 20, length 2 m from 0, cell 10 gives 1.0 + 5 ×
                             ' 1.05 × 0.1 = 1.525.
-                            For I = [iN] To CInt((frc.Start.num + frc.Utbredning.num) / DX)
+                            For I = [iN] To CInt((frc.Start.num + frc.Utbredning.num) / DX) - 1
                                 P(I) += f1 * DX + (f2 - f1) / frc.Utbredning.num * ((I + 0.5) * DX - frc.Start.num) * DX
                             Next
                     End Select

@@ -62,8 +62,8 @@ Public Class dlgKrafter
 
     Private Sub dlgKrafter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' List(0) requires a non-empty list. It is used here only to fetch the type names.
-        force = clsForceFile_bas.List(0)
+        ' A new force is used here only to fetch the type names, so the list may be empty.
+        force = New clsForce
         cmbTyp.Items.Clear()
 
         ' Krafttyper
@@ -153,8 +153,11 @@ Public Property Status As enumDialogStatus
     End Sub
 
     Private Sub Skriv()
-        ' With no force selected, the boxes keep their old text.
-        If force Is Nothing Then Exit Sub
+        ' With no force selected, the value boxes are hidden.
+        If force Is Nothing Then
+            edtVanster.Visible = False : edtHoger.Visible = False : edtStart.Visible = False : edtUtbredning.Visible = False
+            Exit Sub
+        End If
 
         Me.cmbTyp.Text = force.Typer.text
 
@@ -169,7 +172,8 @@ Public Property Status As enumDialogStatus
     End Sub
 
     Private Sub cmbTyp_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTyp.SelectedIndexChanged
-        ' A SelectedIndex of -1 would fail the forceTypes lookup.
+        ' With no force selected, or a SelectedIndex of -1, there is no type to set.
+        If force Is Nothing OrElse cmbTyp.SelectedIndex = -1 Then Exit Sub
         force.Typ = CType(forceTypes(cmbTyp.SelectedIndex), clsForce_bas.enumForceType)
         Skriv()
     End Sub

@@ -8,6 +8,9 @@ Public Class tstIndata
     Public Sub IndatafilenGerTillbakaVardena()
         basSynolorApp.Skapa()
         With synolorApp.Construction
+            ' En ändrad tjocklek ensam räknas som en ändring.
+            .T1.num = 0.25
+            Assert.True(.CheckModifierad())
             .L3.num = 6
             .FikGiven.Value = True
             .Fik.num = 32
@@ -24,6 +27,7 @@ Public Class tstIndata
 
         With synolorApp.Construction
             Assert.Equal(6.0F, .L3.num)
+            Assert.Equal(0.25F, .T1.num)
             Assert.True(.FikGiven.Value)
             Assert.Equal(32.0F, .Fik.num)
             Assert.Equal("C35/45", .Betong.Desc)

@@ -44,6 +44,58 @@ Public Class tstLaster
         Assert.False(synolorApp.Construction.CheckModifierad())
     End Sub
 
+    ''' <summary>
+    ''' Utan vald kraft går dialogen att öppna, värderutorna döljs och typvalet gör inget.
+    ''' </summary>
+    <Fact>
+    Public Sub KrafterUtanValdKraft()
+        basSynolorApp.Skapa()
+        synolorApp.frm = New frmHuvud
+        Dim dlg As New dlgKrafter
+        dlg.Show()
+        Application.DoEvents()
+        Assert.True(Kontroll(dlg, "edtVanster").Visible)
+        Kontroll(dlg, "btnBorttag").PerformClick()
+        Assert.Empty(clsForceFile_bas.List)
+        Assert.False(Kontroll(dlg, "edtVanster").Visible)
+        Kontroll(dlg, "cmbTyp").SelectedIndex = 0
+        dlg.Dispose()
+
+        ' Med tom kraftlista går dialogen att öppna på nytt.
+        dlg = New dlgKrafter
+        dlg.Show()
+        Application.DoEvents()
+        dlg.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' En trapetslast 10 kN/m² från 0.1 m över 0.5 m ger samma moment som 5 punktkrafter om 1 kN/m
+    ''' i cellerna 1 till 5.
+    ''' </summary>
+    <Fact>
+    Public Sub TrapetslastSlutarVidSinLangd()
+        basSynolorApp.Skapa()
+        Dim T(32), M(32), MB, HRB, VRB, Y, Jsum As Single
+        Dim nstr As Integer = synolorApp.Construction.Nstr.num
+        clsForceFile_bas.List.Clear()
+        Dim trapets As New clsForce(clsForce_bas.enumForceType.Trapets)
+        trapets.Vanster.num = 10 : trapets.Hoger.num = 10 : trapets.Start.num = 0.1 : trapets.Utbredning.num = 0.5
+        clsForceFile_bas.List.Add(trapets)
+        synolorApp.Construction.CheckModifierad(True)
+        ResFilMrk11(1, nstr, T, M, MB, HRB, VRB, Y, Jsum, "LOAD")
+        Dim mbTrapets As Single = MB
+
+        clsForceFile_bas.List.Clear()
+        For i As Integer = 1 To 5
+            Dim punkt As New clsForce(clsForce_bas.enumForceType.Punktkraft)
+            punkt.Vanster.num = 1 : punkt.Start.num = i / 10
+            clsForceFile_bas.List.Add(punkt)
+        Next
+        synolorApp.Construction.CheckModifierad(True)
+        ResFilMrk11(1, nstr, T, M, MB, HRB, VRB, Y, Jsum, "LOAD")
+        Assert.True(Math.Abs(mbTrapets - MB) < 0.001 * MB, mbTrapets & " <> " & MB)
+    End Sub
+
     <Fact>
     Public Sub LastkombinationerValjs()
         basSynolorApp.Skapa()

@@ -42,6 +42,22 @@ Public Class tstRapport
         Next
     End Sub
 
+    ''' <summary>
+    ''' H1 0 och H3 0 ger R 0 och plan väg: PARGR1 = 0 och PARGR2 = H2 = 0.8, så
+    ''' ytp = 3·0.8·(19·0.8/3 + 20)/(8·(19·0.8/2 + 20)) = 0.272 m.
+    ''' </summary>
+    <Fact>
+    Public Sub TyngdpunktUtanVotOchVaglutning()
+        basSynolorApp.Skapa()
+        With synolorApp.Construction
+            .H1.num = 0 : .H3.num = 0
+            .CheckModifierad(True)
+        End With
+        Dim T(32), M(32), MB, HRB, VRB, Y, J As Single
+        ResFilMrk11(2, synolorApp.Construction.Nstr.num, T, M, MB, HRB, VRB, Y, J, "LOAD")
+        Assert.Equal(0.272, Y, 3)
+    End Sub
+
     <Fact>
     Public Sub AddWriteBeskrivningar()
         Dim kultur As CultureInfo = Thread.CurrentThread.CurrentCulture
