@@ -1,4 +1,3 @@
-Imports VB = Microsoft.VisualBasic
 Imports System.Math
 
 Module basSNITTKR

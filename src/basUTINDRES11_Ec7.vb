@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
 ''' <summary>
 ''' Writes the input-data part of the wing wall report: soil, geometry and earth pressure partial
 ''' factors, then the load list and the load combinations.

@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
 ''' <summary>
 ''' Writes the section forces of each load combination after the input data, with one result block
 ''' per combination.

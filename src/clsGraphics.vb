@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 
 
-Imports VB = Microsoft.VisualBasic
-
 Public Class clsGraphics
     Inherits clsGraphics_bas
 
