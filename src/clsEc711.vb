@@ -278,10 +278,10 @@ Public Class clsEc711
     Public Sub BerMrk11(ByRef cRak As String, ByRef L2 As Single, ByRef L3 As Single, ByRef H1 As Single, ByRef H2 As Single, ByRef H3 As Single, ByRef FL As Single, ByRef V1 As Single, ByRef V2 As Single,
                           ByRef VAGLUTN As Single, ByRef SR As Single, ByRef DX As Single, ByRef NSTR As Integer, ByRef FI As Single, ByRef KA As Single, ByRef K0 As Single, ByRef HW As Single, ByRef GAMMA0 As Single, ByRef GAMMAU As Single, ByRef PKJTR As List(Of Single))
 
-        Dim P(200), SM(32), QB(32) As Single
+        Dim P(200), T(32), M(32) As Single
 
-        Dim Ma, QA, R, U As Single
-        Dim PI As Single
+        Dim MB, HRB, VRB, Y As Single
+        Dim J As Single
         Dim I, KMAX As Integer
 
         KMAX = 100
@@ -327,8 +327,8 @@ Public Class clsEc711
             If bSaveResFile Then
                 Call SNITTKR(cRak, L2, L3, H1, H2, H3, FL, V1, V2, VAGLUTN,
                           SR, DX, NSTR, KMAX, FI, KA, K0, HW, GAMMA0, GAMMAU,
-                          PKJTR(iPar - 1), P, SM, QB, Ma, QA, R, U, PI)
-                Call ResFilMrk11(iPar, NSTR, SM, QB, Ma, QA, R, U, PI, "SAVE")
+                          PKJTR(iPar - 1), P, T, M, MB, HRB, VRB, Y, J)
+                Call ResFilMrk11(iPar, NSTR, T, M, MB, HRB, VRB, Y, J, "SAVE")
             End If
         Next clsLC
 
@@ -338,20 +338,20 @@ Public Class clsEc711
                            ByRef fT1 As Single, ByRef fT2 As Single, ByRef fH1 As Single, ByRef fH2 As Single, ByRef fH3 As Single, ByRef Delta As Single)
 
         Dim N, I As Integer
-        Dim Mmax, Qmax, R, U, PI As Single
+        Dim MB, HRB, VRB, Y, J As Single
         Dim Ma(32), QA(32) As Single
 
         Dim vTot, w As Single
         Dim tw As Single
         Dim Ec As Single
-        Dim J As Single
-        Dim Ma0, Ma1, w0, w1 As Single
+        Dim Ic As Single
+        Dim Mx0, Mx1, x0, x1 As Single
 
 
         '---------------------------------------------------------------------
         ' Finna moment, skjuvkraft och deformationer Mrk 11
         '---------------------------------------------------------------------
-        ResFilMrk11(iLKB, NSTR, Qa, Ma, Mmax, Qmax, R, U, PI, "LOAD")
+        ResFilMrk11(iLKB, NSTR, Qa, Ma, MB, HRB, VRB, Y, J, "LOAD")
 
         Dim x(32) As Single
         Dim Mx(32) As Single
@@ -386,21 +386,21 @@ Public Class clsEc711
             ' m), and thickness likewise from T1 to T2.
             w = vTot - (fH1 + fH2) * x(I) / fL3  'linjär höjdändring
             tw = fT1 - (fT1 - fT2) * x(I) / fL3 'linjär tjocklekändring
-            J = w * tw ^ 3 / 12  'tröghetsmoment
+            Ic = w * tw ^ 3 / 12  'tröghetsmoment
             'w0=moment*l^2/(2EI),  approximerad böjekvation
-            Mx(I) = Mx(I) * w / (0.6 * Ec * J)
+            Mx(I) = Mx(I) * w / (0.6 * Ec * Ic)
         Next
 
 
         ' Trapezoidal integration of Mx over x; Delta restarts at 0 on every call.
-        Ma0 = Mx(1) : w0 = x(1) : Delta = 0
+        Mx0 = Mx(1) : x0 = x(1) : Delta = 0
 
         For I = 2 To N
 
 
-            Ma1 = Mx(I) : w1 = x(I)
-            Delta = Delta + (Ma0 + Ma1) / 2 * (w1 - w0)
-            Ma0 = Ma1 : w0 = w1
+            Mx1 = Mx(I) : x1 = x(I)
+            Delta = Delta + (Mx0 + Mx1) / 2 * (x1 - x0)
+            Mx0 = Mx1 : x0 = x1
         Next
     End Sub
 
