@@ -220,8 +220,6 @@ Public Class clsEc711
             fFi = 0 : fKA = Ka.num : fK0 = Kv.num
         End If
 
-        FI = fFi * System.Math.PI / 180
-
         If ((fFi > 0)) Then
             FI = fFi * System.Math.PI / 180
             ' Ka = tan²(45° − φ/2) and K0 = 1 − sin φ; φ = 30° gives Ka 0.333 and K0 0.5.

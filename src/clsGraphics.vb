@@ -20,8 +20,6 @@ Public Class clsGraphics
     End Sub
 
     Public Overrides Sub Create(xwindow As Integer, zwindow As Integer, drawObjects As List(Of clsDrawObject), Optional clipboard As Boolean = False)
-        Dim i As Integer
-
         If Valid(xwindow, zwindow) = False Then Exit Sub
 
         ' Both branches overwrite this, so it only stays for other diagram values and for printer
@@ -39,8 +37,7 @@ Public Class clsGraphics
             Case enumGraphics.ePrinter
                 ' Only page 1 draws. On any other page drawObjects is neither cleared nor
                 ' refilled.
-                i = pageNumber
-                Select Case i
+                Select Case pageNumber
 
 
                     Case 1
@@ -65,8 +62,8 @@ Public Class clsGraphics
         Dim x, z As Single
 
         'Linjal Beregning för geometri som väger in mest
-        Dim ppmm As Single = CSng(0.35 * xwindow / synolorApp.Construction.L3.num)
-        Dim lp As Single = CSng(0.35 * zwindow / synolorApp.Construction.FL.num)
+        Dim ppmm As Single = 0.35 * xwindow / synolorApp.Construction.L3.num
+        Dim lp As Single = 0.35 * zwindow / synolorApp.Construction.FL.num
         Dim t1 As Single = synolorApp.Construction.T1.num
         Dim t2 As Single = synolorApp.Construction.T2.num
         Dim t3 As Single = synolorApp.Construction.T3.num
@@ -87,13 +84,11 @@ Public Class clsGraphics
         xz(0, 2) = -synolorApp.Construction.L3.num : xz(1, 2) = synolorApp.Construction.H1.num
         xz(0, 3) = -synolorApp.Construction.L3.num : xz(1, 3) = synolorApp.Construction.H1.num + synolorApp.Construction.H2.num
         xz(0, 4) = 0 : xz(1, 4) = synolorApp.Construction.H1.num + synolorApp.Construction.H2.num + synolorApp.Construction.H3.num
-        drawObject = Nothing
         drawObject = New clsDrawObject
         drawObject.xstartpaper = 0.95 * xwindow
         drawObject.zstartpaper = 0.3 * zwindow
         drawObject.Geometri(1, pixelPerMM, xz, 5, False)
         drawObjects.Add(drawObject)
-        drawObject = Nothing
         drawObject = New clsDrawObject
         drawObject.xstartpaper = 0.95 * xwindow
         drawObject.zstartpaper = 0.3 * zwindow
@@ -101,30 +96,28 @@ Public Class clsGraphics
         drawObject.zstartgeom = (synolorApp.Construction.H1.num + synolorApp.Construction.H2.num + synolorApp.Construction.H3.num) * pixelPerMM
         ' The window width is taken as 250 paper millimetres, so a 1000 pixel window gives 4
         ' pixels per paper millimetre.
-        drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+        drawObject.PixelPerPappersmm = xwindow / 250
         drawObject.MattLinjexy(pixelPerMM, synolorApp.Construction.L2.num, 0, 1, False)
         drawObjects.Add(drawObject)
 
         ' With Rak False, the single L2 dimension is joined by the L3 - L2 part and the full L3
         ' length.
         If synolorApp.Construction.Rak.Value = False Then
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.95 * xwindow
             drawObject.zstartpaper = 0.3 * zwindow
             drawObject.xstartgeom = -(synolorApp.Construction.L3.num - synolorApp.Construction.L2.num) * pixelPerMM
             drawObject.zstartgeom = (synolorApp.Construction.H1.num + synolorApp.Construction.H2.num + synolorApp.Construction.H3.num) * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, synolorApp.Construction.L3.num - synolorApp.Construction.L2.num, 0, 1, False)
             drawObjects.Add(drawObject)
 
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.95 * xwindow
             drawObject.zstartpaper = 0.3 * zwindow
             drawObject.xstartgeom = -synolorApp.Construction.L3.num * pixelPerMM
             drawObject.zstartgeom = (synolorApp.Construction.H1.num + synolorApp.Construction.H2.num + synolorApp.Construction.H3.num) * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, synolorApp.Construction.L3.num, 0, 2, False)
             drawObjects.Add(drawObject)
 
@@ -164,7 +157,6 @@ Public Class clsGraphics
         x = synolorApp.Construction.L2.num - synolorApp.Construction.L3.num : z = 0
         trn.TrnMatGrad(synolorApp.Construction.V1.num * 360 / 400)
         trn.fTrnKrdLG(x, z)
-        drawObject = Nothing
         drawObject = New clsDrawObject
         drawObject.xstartpaper = 0.3 * xwindow
         drawObject.zstartpaper = 0.8 * zwindow
@@ -175,12 +167,11 @@ Public Class clsGraphics
         drawObjects.Add(drawObject)
 
         If synolorApp.Construction.Rak.Value = False Then
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.3 * xwindow
             drawObject.zstartpaper = 0.8 * zwindow
             drawObject.xstartgeom = x * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, x, 0, 1, False)
             drawObjects.Add(drawObject)
 
@@ -197,7 +188,6 @@ Public Class clsGraphics
         xz(0, 2) = x : xz(1, 2) = z
         xz(0, 3) = synolorApp.Construction.L2.num : xz(1, 3) = t3 / 2
 
-        drawObject = Nothing
         drawObject = New clsDrawObject
         drawObject.xstartpaper = 0.3 * xwindow
         drawObject.zstartpaper = 0.8 * zwindow
@@ -205,7 +195,6 @@ Public Class clsGraphics
         drawObjects.Add(drawObject)
 
         'Rotationspunkt tapp
-        drawObject = Nothing
         drawObject = New clsDrawObject
         drawObject.xstartpaper = 0.3 * xwindow
         drawObject.zstartpaper = 0.8 * zwindow
@@ -217,12 +206,11 @@ Public Class clsGraphics
             ' This is the horizontal distance between the midpoints of the two end edges of the
             ' rotated section. Unrotated with L3 = 10, it is 0 - (-10) = 10.
             x = (xzRot(0, 0) + xzRot(0, 4)) / 2 - (xzRot(0, 2) + xzRot(0, 3)) / 2
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.3 * xwindow
             drawObject.zstartpaper = 0.8 * zwindow
             drawObject.xstartgeom = -x * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, x, 0, 2, False)
             drawObjects.Add(drawObject)
 
@@ -230,39 +218,36 @@ Public Class clsGraphics
 
         'Höjd H1
         If synolorApp.Construction.H1.num > 0 Then
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.95 * xwindow
             drawObject.zstartpaper = 0.3 * zwindow
             drawObject.xstartgeom = -synolorApp.Construction.L3.num * pixelPerMM
             drawObject.zstartgeom = 0
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, 0, synolorApp.Construction.H1.num, -1, False)
             drawObjects.Add(drawObject)
         End If
 
         'Höjd H2
         If synolorApp.Construction.H2.num > 0 Then
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.95 * xwindow
             drawObject.zstartpaper = 0.3 * zwindow
             drawObject.xstartgeom = -synolorApp.Construction.L3.num * pixelPerMM
             drawObject.zstartgeom = synolorApp.Construction.H1.num * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, 0, synolorApp.Construction.H2.num, -1, False)
             drawObjects.Add(drawObject)
         End If
 
         'Höjd H3
         If synolorApp.Construction.H3.num > 0 Then
-            drawObject = Nothing
             drawObject = New clsDrawObject
             drawObject.xstartpaper = 0.95 * xwindow
             drawObject.zstartpaper = 0.3 * zwindow
             drawObject.xstartgeom = -synolorApp.Construction.L3.num * pixelPerMM
             drawObject.zstartgeom = (synolorApp.Construction.H1.num + synolorApp.Construction.H2.num) * pixelPerMM
-            drawObject.PixelPerPappersmm = CSng(xwindow / 250)
+            drawObject.PixelPerPappersmm = xwindow / 250
             drawObject.MattLinjexy(pixelPerMM, 0, synolorApp.Construction.H3.num, -1, False)
             drawObjects.Add(drawObject)
         End If

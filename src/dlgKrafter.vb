@@ -141,7 +141,6 @@ Public Property Status As enumDialogStatus
 #End Region
 
     Private Sub btnNy_Click(sender As Object, e As EventArgs) Handles btnNy.Click
-        force = Nothing
         force = New clsForce
         force.LoadType.Typ = clsLoadType.enumStandard.eSurcharge
         ' Count before Add is the new item's index: with 3 forces it is 3, labelled "4 ...".
