@@ -9,11 +9,6 @@ Public Class dlgGrunddata
     Private Sub dlgGrunddata_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         synolorApp.frm.SetOkAndBackaButton(OKButton, btnBacka, Nothing)
 
-        ' The two radio buttons sit in different group boxes and do not uncheck each other, so
-        ' both are set here from FikGiven.
-        rbtnFriktion.Checked = synolorApp.Construction.FikGiven.Value
-        rbtnKoap.Checked = Not synolorApp.Construction.FikGiven.Value
-
         Skriv()
         ' Status stays eBreak until Next or Back sets it, so closing the window any other way
         ' reports eBreak.
@@ -104,6 +99,8 @@ Public Class dlgGrunddata
     ''' </summary>
     Private Sub Skriv()
         Dim rbt As Boolean = synolorApp.Construction.FikGiven.Value
+        ' The two radio buttons sit in different group boxes and do not uncheck each other, so
+        ' both are set here from FikGiven.
         rbtnFriktion.Checked = rbt
         rbtnKoap.Checked = Not rbt
         edtFik.Visible = rbt
